@@ -15,7 +15,7 @@ Public Class frmNews
     Private LocalWebDocumentsDir As String = ""
     Private LocalWebPicturesDir As String = ""
     Private TrasfErrors As Boolean = False
-    Private MainPicture As String
+    Private MainPicture As String = ""
 
     Private Sub frmNews_Load(ByVal sender As System.Object, _
                             ByVal e As System.EventArgs) _
@@ -702,9 +702,9 @@ Public Class frmNews
         If myFile.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
 
             percorso = myFile.FileName
-            ' The file name is the part after the last backslash. It becomes the name used in the
-            ' web folder.
-            vPercorso = percorso.Split(New [Char]() {"\"c})
+            ' The file name is the part after the last backslash or slash. It becomes the name used
+            ' in the web folder.
+            vPercorso = percorso.Split(New [Char]() {"\"c, "/"c})
             nome = vPercorso(vPercorso.Length - 1)
             HListView1.Add(New Bitmap(myFile.FileName), nome, myFile.FileName)
 
