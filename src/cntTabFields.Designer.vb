@@ -39,7 +39,7 @@ Partial Class cntTabFields
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(44, 29)
+        Me.Label8.Location = New System.Drawing.Point(22, 29)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(33, 13)
         Me.Label8.TabIndex = 0
@@ -48,7 +48,7 @@ Partial Class cntTabFields
         'Label7
         '
         Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(44, 50)
+        Me.Label7.Location = New System.Drawing.Point(22, 50)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(57, 13)
         Me.Label7.TabIndex = 1
@@ -57,7 +57,7 @@ Partial Class cntTabFields
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(44, 92)
+        Me.Label6.Location = New System.Drawing.Point(22, 92)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(34, 13)
         Me.Label6.TabIndex = 2
@@ -66,7 +66,7 @@ Partial Class cntTabFields
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(44, 183)
+        Me.Label5.Location = New System.Drawing.Point(22, 183)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(58, 13)
         Me.Label5.TabIndex = 3
@@ -74,14 +74,14 @@ Partial Class cntTabFields
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(138, 21)
+        Me.TextBox6.Location = New System.Drawing.Point(116, 21)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(663, 20)
         Me.TextBox6.TabIndex = 4
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(138, 47)
+        Me.TextBox5.Location = New System.Drawing.Point(116, 47)
         Me.TextBox5.Multiline = True
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(663, 36)
@@ -89,7 +89,7 @@ Partial Class cntTabFields
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(138, 89)
+        Me.TextBox4.Location = New System.Drawing.Point(116, 89)
         Me.TextBox4.Multiline = True
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(663, 86)
@@ -98,7 +98,7 @@ Partial Class cntTabFields
         'ListView2
         '
         Me.ListView2.LargeImageList = Me.ImageList1
-        Me.ListView2.Location = New System.Drawing.Point(138, 183)
+        Me.ListView2.Location = New System.Drawing.Point(116, 183)
         Me.ListView2.MultiSelect = False
         Me.ListView2.Name = "ListView2"
         Me.ListView2.Size = New System.Drawing.Size(566, 67)
@@ -114,7 +114,7 @@ Partial Class cntTabFields
         'Button7
         '
         Me.Button7.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button7.Location = New System.Drawing.Point(726, 183)
+        Me.Button7.Location = New System.Drawing.Point(704, 183)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(75, 23)
         Me.Button7.TabIndex = 8
@@ -124,7 +124,7 @@ Partial Class cntTabFields
         'Button6
         '
         Me.Button6.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button6.Location = New System.Drawing.Point(726, 212)
+        Me.Button6.Location = New System.Drawing.Point(704, 212)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(75, 23)
         Me.Button6.TabIndex = 9
@@ -133,8 +133,6 @@ Partial Class cntTabFields
         '
         'cntTabFields
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.Button6)
         Me.Controls.Add(Me.Button7)
         Me.Controls.Add(Me.ListView2)
