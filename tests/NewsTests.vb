@@ -5,12 +5,22 @@ Imports System.IO
 ''' The news jobs, run on the program's own windows against the WelvoVio stand-in.
 ''' </summary>
 Public Class NewsTests
+    Implements IDisposable
 
     ''' <summary>
     ''' As the program's start does: no Windows Forms synchronization context on the UI thread.
     ''' </summary>
     Public Sub New()
         WindowsFormsSynchronizationContext.AutoInstall = False
+    End Sub
+
+    ''' <summary>
+    ''' A window that a failed test left open would stand in the next test's way.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
+            If Not TypeOf frm Is frmMain Then frm.Dispose()
+        Next
     End Sub
 
     Private Shared Function OpenNews(ByVal mode As Integer, ByVal idNews As Integer) As frmNews
