@@ -45,15 +45,16 @@ Public Class NewsTests
         Return esito
     End Function
 
-    Private Shared Sub AddPicture(ByVal frm As frmNews, ByVal name As String, ByVal colour As Color)
-        Dim percorso As String = NewPicture(name, colour)
-        ' The file dialog: the path is typed as the file name, then Open is pressed.
+    ''' <summary>
+    ''' Presses the button and, in the file dialog it opens, types the path and presses Open.
+    ''' </summary>
+    Private Shared Sub PickFile(ByVal button As Button, ByVal percorso As String)
         WhenOpen(Function(f) f.Text = "Open",
                  Sub(f)
                      f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = percorso
                      DirectCast(f.AcceptButton, Button).PerformClick()
                  End Sub)
-        frm.Button5.PerformClick()
+        button.PerformClick()
     End Sub
 
     Private Shared Sub AddLink(ByVal frm As frmNews, ByVal testo As String, ByVal link As String)
@@ -96,16 +97,18 @@ Public Class NewsTests
 
     ''' <summary>
     ''' Writes an item as an editor does: titles in the first two languages, a document in the
-    ''' second, two pictures with the second as main picture, two links, top news.
+    ''' second, two pictures with the second as main picture, two links, top news. The files
+    ''' are picked in the file dialog.
     ''' </summary>
     Private Shared Function SaveNewItem(ByVal prefix As String) As String
         Dim frm As frmNews = OpenNews(0, 0)
         frm.CntTabFields1.fTitolo = "Opening"
         frm.CntTabFields2.fTitolo = "Apertura"
         frm.CntTabFields2.fTesto = "Testo"
-        frm.CntTabFields2.fTableDocuments.AddRow("1", prefix & ".txt", NewDocument(prefix & ".txt"), "")
-        AddPicture(frm, prefix & "1.jpg", Color.Red)
-        AddPicture(frm, prefix & "2.jpg", Color.Blue)
+        frm.TabControl1.SelectedIndex = 1
+        PickFile(frm.CntTabFields2.Button7, NewDocument(prefix & ".txt"))
+        PickFile(frm.Button5, NewPicture(prefix & "1.jpg", Color.Red))
+        PickFile(frm.Button5, NewPicture(prefix & "2.jpg", Color.Blue))
         Click(Picture(frm, 1))
         frm.Button10.PerformClick()
         AddLink(frm, "Sito", "www.example.org")
@@ -164,6 +167,9 @@ Public Class NewsTests
         frm.Button4.PerformClick()
         frm.cntGridLinks.Rows(0).Selected = True
         frm.Button8.PerformClick()
+        frm.TabControl1.SelectedIndex = 2
+        frm.CntTabFields3.ListView2.Items(0).Selected = True
+        frm.CntTabFields3.Button6.PerformClick()
 
         Assert.Contains("AGGIORNAMENTO WEB COMPLETATO", Press(frm))
         Dim news As EB.tbNews = GetNews(idNews)
@@ -174,6 +180,7 @@ Public Class NewsTests
         Assert.Equal(3, det.Count)
         Assert.Equal("Opening, new||%", det("en-GB"))
         Assert.Equal("Apertura|Testo|%modifica.txt%", det("it-IT"))
+        Assert.Equal("Apertura|Testo|%", det("fr-FR"))
     End Sub
 
     <Fact>
