@@ -10,7 +10,7 @@ Namespace EB
     Public Class tbNews
 
         Public IdNews As Integer
-        Public DateNews As Date = Date.Today
+        Public DateNews As Date
         Public MainPicture As String = ""
         Public Pictures As String = ""
         Public Links As String = ""
