@@ -255,6 +255,7 @@ Public Class NewsTests
         frmMain.Show()
         WhenOpen(Function(f) TypeOf f Is frmNews,
                  Sub(f)
+                     ' A title alone: no picture, and no main picture chosen.
                      DirectCast(f, frmNews).CntTabFields1.fTitolo = "Dalla lista"
                      Press(DirectCast(f, frmNews))
                  End Sub)
