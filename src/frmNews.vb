@@ -206,7 +206,6 @@ Public Class frmNews
 
 
         If cntGridLinks.Rows.Count > 0 AndAlso cntGridLinks.SelectedRows.Count > 0 Then
-            Dim r As Integer = 0
             ' Cell 0 is the hidden IdRow column, which is the key used by DeleteRow.
             TableLinks.DeleteRow(cntGridLinks.Rows(cntGridLinks.SelectedRows(0).Index).Cells(0).Value)
             cntGridLinks.DataSource = TableLinks
@@ -361,8 +360,6 @@ Public Class frmNews
 
         frmDialog.txtDialog.Text = frmDialog.txtDialog.Text & "Aggiornamento tabella NewsDetails" & vbCrLf
         frmDialog.Refresh()
-
-        cnt = New cntTabFields
 
         For t As Integer = 0 To TabControl1.TabPages.Count - 1
             If TabControl1.TabPages(t).Tag <> "" Then

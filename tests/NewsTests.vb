@@ -2,7 +2,8 @@ Imports System.Configuration
 Imports System.IO
 
 ''' <summary>
-''' The news jobs, run on the program's own windows against the WelvoVio stand-in.
+''' Writing, opening, changing and deleting news items, on the program's own windows against the
+''' WelvoVio stand-in.
 ''' </summary>
 Public Class NewsTests
     Implements IDisposable
